@@ -275,7 +275,7 @@ Public Class PharmacyStore_POconversion : Inherits System.Web.UI.Page
                                 _genFun.RunScript(Me, "ShowError('Warning','Validity date processing error');", True)
                                 Exit Sub
                             Else
-                                If Len(Trim(CType(Row.FindControl("hidEDdate"), HtmlInputHidden).Value)) <= 0 Then
+                                If Len(Trim(CType(Row.FindControl("hidEDdate"), HtmlInputHidden).Value)) > 0 Then
                                     If _genFun.ConvertToDate(Trim(CType(Row.FindControl("hidEDdate"), HtmlInputHidden).Value), objMast.POMedDate, "dd/MM/yyyy") = False Then
                                         _genFun.RunScript(Me, "ShowError('Warning','Date processing error');", True)
                                         Exit Sub

@@ -8,6 +8,7 @@ Imports System.Web.UI.WebControls
 Namespace ASP
     Public Class pharmacystore_poconversion_aspx
         Inherits Global.PharmacyStore_POconversion
+        Implements Global.System.Web.SessionState.IRequiresSessionState
 
         Private Shared __initialized As Boolean
         Private Shared __stringResource As Object
