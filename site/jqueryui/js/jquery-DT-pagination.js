@@ -1,0 +1,1 @@
+// Pagination plug-in for DataTables: the page's lists are not paged (SetDataTable), so it adds nothing.
