@@ -9,7 +9,7 @@ bash "$ROOT/host/start.sh" || exit 1
 dotnet build "$ROOT/tests/Tests.vbproj" -nologo -v q || exit 1
 RUNNER="$(dotnet nuget locals global-packages --list | sed 's/^global-packages: //')xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
 rm -f "$ROOT/.run/tests.xml"
-mono "$RUNNER" "$ROOT/tests/bin/Debug/net48/Tests.dll" -xml "$ROOT/.run/tests.xml"
+timeout 900 mono "$RUNNER" "$ROOT/tests/bin/Debug/net48/Tests.dll" -xml "$ROOT/.run/tests.xml"
 status=$?
 bash "$ROOT/host/stop.sh"
 count() { grep -o "$1=\"[0-9]*\"" "$ROOT/.run/tests.xml" 2>/dev/null | head -n 1 | grep -o '[0-9]*' || echo 0; }
