@@ -1,7 +1,3 @@
-Imports System.Globalization
-Imports System.IO
-Imports System.Web.UI
-
 Public Class GenFunction
 
     ' Sends a request without a signed-in user to the sign-in page and ends it.
