@@ -15,6 +15,16 @@ Public Class POconversionTests
         Return CLng(PageClient.Execute(sql))
     End Function
 
+    ' Seeds a store's rows and opens its page signed in; row1 and row2 are the master rows of Q<key>1 and Q<key>2.
+    Private Shared Function OpenSeeded(ByRef key As String, ByRef row1 As String, ByRef row2 As String) As PageClient
+        key = PageClient.Seed()
+        Dim client As PageClient = PageClient.SignedIn("H" & key, "S" & key)
+        client.Open()
+        row1 = client.MasterRow("Q" & key & "1")
+        row2 = client.MasterRow("Q" & key & "2")
+        Return client
+    End Function
+
     <Fact>
     Public Sub OpenPage_ListsTheStoresPendingQuotationsWithTheFirstActive_SignedOutGoesToSignIn()
         Dim key As String = PageClient.Seed()
@@ -68,10 +78,8 @@ Public Class POconversionTests
 
     <Fact>
     Public Sub Convert_MakesTheTickedRowsPurchaseOrders_WithOrWithoutExpectedDelivery()
-        Dim key As String = PageClient.Seed()
-        Dim client As PageClient = PageClient.SignedIn("H" & key, "S" & key)
-        client.Open()
-        Dim row1 As String = client.MasterRow("Q" & key & "1"), row2 As String = client.MasterRow("Q" & key & "2")
+        Dim key As String = Nothing, row1 As String = Nothing, row2 As String = Nothing
+        Dim client As PageClient = OpenSeeded(key, row1, row2)
         Dim html As String = client.PostBack("cmdConvert", Fields(row1 & "chkmark", "on", row2 & "chkmark", "on", row2 & "hidSUCODE", "SU" & key,
                                                                   "hidSelectedQucSlnos", "Q" & key & "1,Q" & key & "2"))
         Assert.Contains("ShowError('Info','Converted Successfully');", html)
@@ -85,10 +93,8 @@ Public Class POconversionTests
 
     <Fact>
     Public Sub Convert_RefusesARowWithoutSupplierOrValidity_AndNothingTicked()
-        Dim key As String = PageClient.Seed()
-        Dim client As PageClient = PageClient.SignedIn("H" & key, "S" & key)
-        client.Open()
-        Dim row1 As String = client.MasterRow("Q" & key & "1"), row2 As String = client.MasterRow("Q" & key & "2")
+        Dim key As String = Nothing, row1 As String = Nothing, row2 As String = Nothing
+        Dim client As PageClient = OpenSeeded(key, row1, row2)
         Dim both As String = "Q" & key & "1,Q" & key & "2"
         Assert.Contains("ShowError('Warning','Supplier not found');", client.PostBack("cmdConvert", Fields(row1 & "chkmark", "on", row2 & "chkmark", "on", "hidSelectedQucSlnos", both)))
         Assert.Contains("ShowError('Warning','Validity date processing error');", client.PostBack("cmdConvert", Fields(row1 & "chkmark", "on", row1 & "hidPOvalidUpto", "", "hidSelectedQucSlnos", both)))
@@ -98,10 +104,8 @@ Public Class POconversionTests
 
     <Fact>
     Public Sub SavePOconversion_SavesAllOrNothing()
-        Dim key As String = PageClient.Seed()
-        Dim client As PageClient = PageClient.SignedIn("H" & key, "S" & key)
-        client.Open()
-        Dim row1 As String = client.MasterRow("Q" & key & "1"), row2 As String = client.MasterRow("Q" & key & "2")
+        Dim key As String = Nothing, row1 As String = Nothing, row2 As String = Nothing
+        Dim client As PageClient = OpenSeeded(key, row1, row2)
         Dim html As String = client.PostBack("cmdConvert", Fields(row1 & "chkmark", "on", row2 & "chkmark", "on", row2 & "hidSUCODE", "NO" & key,
                                                                   "hidSelectedQucSlnos", "Q" & key & "1,Q" & key & "2"))
         Assert.Contains("ShowError('Warning','Save failed');", html)
