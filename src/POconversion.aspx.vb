@@ -221,7 +221,7 @@ Public Class PharmacyStore_POconversion : Inherits System.Web.UI.Page
         Dim lastIndex As Integer = 0
         For Each m As Match In Regex.Matches(text, Regex.Escape(filter), RegexOptions.IgnoreCase)
             sb.Append(HttpUtility.HtmlEncode(text.Substring(lastIndex, m.Index - lastIndex)))
-            sb.Append("<span style='color:red'>").Append(HttpUtility.HtmlEncode(filter)).Append("</span>")
+            sb.Append("<span style='color:red'>").Append(HttpUtility.HtmlEncode(m.Value)).Append("</span>")
             lastIndex = m.Index + m.Length
         Next
         sb.Append(HttpUtility.HtmlEncode(text.Substring(lastIndex)))

@@ -62,7 +62,7 @@ Public Class POconversionTests
         Dim key As String = PageClient.Seed()
         Dim client As PageClient = PageClient.SignedIn("H" & key, "S" & key)
         Dim found As String = Lookup(client, "SUPPLIES " & key)
-        Assert.Contains("<span style='color:red'>SUPPLIES " & key & "</span>", found)
+        Assert.Contains("<span style='color:red'>Supplies " & StrConv(key, VbStrConv.ProperCase) & "</span>", found)
         Assert.Contains("InsertSupplier('Medi Supplies ", found)
         Assert.Contains("','SU" & key & "','Credit 30 days','txtBox');", found)
         Assert.Contains("No Data Found", Lookup(client, "no such " & key))
