@@ -107,6 +107,7 @@ Namespace ASP
         Private Function __BuildControl__control11() As HtmlLink
             Dim link As New HtmlLink()
             link.Href = "css/CommonStyles.css"
+            CType(link, IAttributeAccessor).SetAttribute("rel", "stylesheet")
             CType(link, IAttributeAccessor).SetAttribute("type", "text/css")
             Return link
         End Function
