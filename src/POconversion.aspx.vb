@@ -69,7 +69,6 @@ Public Class PharmacyStore_POconversion : Inherits System.Web.UI.Page
             End If
             Return True
         Catch ex As Exception
-            Dim _genFun As New GenFunction()
             _genFun.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")
             Return False
         End Try
@@ -163,12 +162,9 @@ Public Class PharmacyStore_POconversion : Inherits System.Web.UI.Page
     <WebMethod()>
     Public Shared Function LoadAjax(ByVal paramData As Dictionary(Of String, String)) As String
 
-        Dim _LabBLL As New LabResultBLL
         Dim _Data As DataTable = New DataTable
 
         Dim sbHTML As New Text.StringBuilder
-        sbHTML.Append("")
-        Dim htmlcode As String = ""
 
         Try
 
@@ -238,10 +234,6 @@ Public Class PharmacyStore_POconversion : Inherits System.Web.UI.Page
 
             Dim selectedSUCslnos As String = hidSelectedQucSlnos.Value
 
-
-            Dim rowData As New DataTable
-            Dim mastData As New DataTable
-            Dim selectedSupQuCSLNOs As String = UCase(Replace(Trim(selectedSUCslnos), ",", "','"))
             For Each Row As RepeaterItem In Me.rptMastDataList.Items
                 Dim chkBoxStatus As HtmlInputCheckBox = CType(Row.FindControl("chkmark"), HtmlInputCheckBox)
 
