@@ -299,7 +299,6 @@ Public Class PharmacyStore_POconversion : Inherits System.Web.UI.Page
                                     dobj2.PODtaxAmount = If(IsDBNull(drw("QUN_TAXAMT")), 0, drw("QUN_TAXAMT"))
                                     dobj2.PODvalue = If(IsDBNull(drw("NETFIGURE")), 0, drw("NETFIGURE"))
                                     dobj2.PODdisAmount = If(IsDBNull(drw("QUN_DISAMT")), 0, drw("QUN_DISAMT"))
-                                    dobj2.PODdisAmount = If(IsDBNull(drw("QUN_DISAMT")), 0, drw("QUN_DISAMT"))
                                     dobj2.PODfreeQty = If(IsDBNull(drw("QUN_FREEQTY")), 0, drw("QUN_FREEQTY"))
                                     dObj.Add(dobj2)
 
