@@ -232,14 +232,14 @@ Public Class PharmacyStore_POconversion : Inherits System.Web.UI.Page
             Dim itemList As New List(Of POconversionMastDto)
             Dim isItemAvl As Boolean = False
 
-            Dim selectedSUCslnos As String = hidSelectedQucSlnos.Value
+            Dim selectedQucSlnos As String = hidSelectedQucSlnos.Value
 
             For Each Row As RepeaterItem In Me.rptMastDataList.Items
                 Dim chkBoxStatus As HtmlInputCheckBox = CType(Row.FindControl("chkmark"), HtmlInputCheckBox)
 
                 Dim chkBoxQuSlno As String = Trim(chkBoxStatus.Attributes("data-qucslno"))
 
-                If Trim(selectedSUCslnos).Contains(chkBoxQuSlno) = True Then
+                If Trim(selectedQucSlnos).Contains(chkBoxQuSlno) = True Then
                     If chkBoxStatus.Checked = True Then
 
                         If Len(Trim(CType(Row.FindControl("hidSUCODE"), HtmlInputHidden).Value)) <= 0 Then
@@ -277,33 +277,33 @@ Public Class PharmacyStore_POconversion : Inherits System.Web.UI.Page
 
                             objMast.POMpayment = Trim(CType(Row.FindControl("hidSUCDELIVERY"), HtmlInputHidden).Value)
                             objMast.QUCSLNO_TransferUpdate = chkBoxQuSlno
-                            Dim dObj As New List(Of POconversionDetailDto)
+                            Dim detailList As New List(Of POconversionDetailDto)
                             Dim DTdetail As New DataTable
                             DTdetail = New PharmacyStoreBLL().GetPOConversionDetailListData(chkBoxQuSlno)
                             If DTdetail.Rows.Count > 0 Then
                                 For Each drw As DataRow In DTdetail.Rows
-                                    Dim dobj2 As New POconversionDetailDto
+                                    Dim objDetail As New POconversionDetailDto
 
-                                    dobj2.PODdate = Now()
-                                    dobj2.PODitem = If(IsDBNull(drw("IT_CODE")), "", Trim(drw("IT_CODE")))
-                                    dobj2.PODquotDocNum = If(IsDBNull(drw("QUC_SLNO")), "", Trim(drw("QUC_SLNO")))
-                                    dobj2.PODitemQty = If(IsDBNull(drw("QUN_QTY")), 0, drw("QUN_QTY"))
-                                    dobj2.PODitemRate = If(IsDBNull(drw("QUN_RATE")), 0, drw("QUN_RATE"))
-                                    dobj2.PODquNum = If(IsDBNull(drw("QU_NO")), "", Trim(drw("QU_NO")))
-                                    dobj2.PODtDelayDate = objMast.POMedDate
-                                    dobj2.PODorgMRP = If(IsDBNull(drw("QUN_MRP")), 0, drw("QUN_MRP"))
-                                    dobj2.PODtaxCode = If(IsDBNull(drw("TX_CODE")), "", Trim(drw("TX_CODE")))
-                                    dobj2.PODstoreCode = Trim(Session("StoreCounter"))
-                                    dobj2.PODmhCode = Trim(Session("HoCode"))
-                                    dobj2.PODdisPer = If(IsDBNull(drw("QUN_DISPER")), 0, drw("QUN_DISPER"))
-                                    dobj2.PODtaxAmount = If(IsDBNull(drw("QUN_TAXAMT")), 0, drw("QUN_TAXAMT"))
-                                    dobj2.PODvalue = If(IsDBNull(drw("NETFIGURE")), 0, drw("NETFIGURE"))
-                                    dobj2.PODdisAmount = If(IsDBNull(drw("QUN_DISAMT")), 0, drw("QUN_DISAMT"))
-                                    dobj2.PODfreeQty = If(IsDBNull(drw("QUN_FREEQTY")), 0, drw("QUN_FREEQTY"))
-                                    dObj.Add(dobj2)
+                                    objDetail.PODdate = Now()
+                                    objDetail.PODitem = If(IsDBNull(drw("IT_CODE")), "", Trim(drw("IT_CODE")))
+                                    objDetail.PODquotDocNum = If(IsDBNull(drw("QUC_SLNO")), "", Trim(drw("QUC_SLNO")))
+                                    objDetail.PODitemQty = If(IsDBNull(drw("QUN_QTY")), 0, drw("QUN_QTY"))
+                                    objDetail.PODitemRate = If(IsDBNull(drw("QUN_RATE")), 0, drw("QUN_RATE"))
+                                    objDetail.PODquNum = If(IsDBNull(drw("QU_NO")), "", Trim(drw("QU_NO")))
+                                    objDetail.PODtDelayDate = objMast.POMedDate
+                                    objDetail.PODorgMRP = If(IsDBNull(drw("QUN_MRP")), 0, drw("QUN_MRP"))
+                                    objDetail.PODtaxCode = If(IsDBNull(drw("TX_CODE")), "", Trim(drw("TX_CODE")))
+                                    objDetail.PODstoreCode = Trim(Session("StoreCounter"))
+                                    objDetail.PODmhCode = Trim(Session("HoCode"))
+                                    objDetail.PODdisPer = If(IsDBNull(drw("QUN_DISPER")), 0, drw("QUN_DISPER"))
+                                    objDetail.PODtaxAmount = If(IsDBNull(drw("QUN_TAXAMT")), 0, drw("QUN_TAXAMT"))
+                                    objDetail.PODvalue = If(IsDBNull(drw("NETFIGURE")), 0, drw("NETFIGURE"))
+                                    objDetail.PODdisAmount = If(IsDBNull(drw("QUN_DISAMT")), 0, drw("QUN_DISAMT"))
+                                    objDetail.PODfreeQty = If(IsDBNull(drw("QUN_FREEQTY")), 0, drw("QUN_FREEQTY"))
+                                    detailList.Add(objDetail)
 
                                 Next
-                                objMast.POconversionDetailList = dObj
+                                objMast.POconversionDetailList = detailList
                             Else
                                 _genFun.RunScript(Me, "ShowError('Warning','Unable to access quotation details against supplier');", True)
                                 Exit Sub
