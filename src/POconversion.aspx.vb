@@ -117,8 +117,7 @@ Public Class PharmacyStore_POconversion : Inherits System.Web.UI.Page
 
     Public Sub LoadMasterList()
 
-        Dim dtMastData As New DataTable
-        dtMastData = New PharmacyStoreBLL().GetPOConversionMastListData(Session("HoCode"), Session("StoreCounter"), Date.MinValue, Date.MinValue)
+        Dim dtMastData As DataTable = New PharmacyStoreBLL().GetPOConversionMastListData(Session("HoCode"), Session("StoreCounter"), Date.MinValue, Date.MinValue)
         If dtMastData.Rows.Count > 0 Then
             Me.rptMastDataList.DataSource = dtMastData
             Me.rptMastDataList.DataBind()
@@ -130,8 +129,7 @@ Public Class PharmacyStore_POconversion : Inherits System.Web.UI.Page
 
     Public Sub LoadDetailList()
 
-        Dim dtDetailData As New DataTable
-        dtDetailData = New PharmacyStoreBLL().GetPOConversionDetailListData(Trim(hidActiveDtlQucSlno.Value))
+        Dim dtDetailData As DataTable = New PharmacyStoreBLL().GetPOConversionDetailListData(Trim(hidActiveDtlQucSlno.Value))
 
         If dtDetailData.Rows.Count > 0 Then
             Me.rptDetailDataList.DataSource = dtDetailData
@@ -278,8 +276,7 @@ Public Class PharmacyStore_POconversion : Inherits System.Web.UI.Page
                             objMast.POMpayment = Trim(CType(Row.FindControl("hidSUCDELIVERY"), HtmlInputHidden).Value)
                             objMast.QUCSLNO_TransferUpdate = chkBoxQuSlno
                             Dim detailList As New List(Of POconversionDetailDto)
-                            Dim DTdetail As New DataTable
-                            DTdetail = New PharmacyStoreBLL().GetPOConversionDetailListData(chkBoxQuSlno)
+                            Dim DTdetail As DataTable = New PharmacyStoreBLL().GetPOConversionDetailListData(chkBoxQuSlno)
                             If DTdetail.Rows.Count > 0 Then
                                 For Each drw As DataRow In DTdetail.Rows
                                     Dim objDetail As New POconversionDetailDto
